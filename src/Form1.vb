@@ -65,7 +65,7 @@ Public Class Form1
     End Sub
 
     Private Sub AxisX_start_f(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, TextBox12.Leave
-        Dim temp As Double
+        Dim temp As Integer
         Try
             temp = TextBox12.Text * unit_f
         Catch ex As Exception
@@ -87,7 +87,7 @@ Public Class Form1
     End Sub
 
     Private Sub AxisX_stop_f(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, TextBox15.Leave
-        Dim temp As Double
+        Dim temp As Integer
         Try
             temp = TextBox15.Text * unit_f
         Catch ex As Exception
@@ -238,8 +238,8 @@ Public Class Form1
         ' Sends the output level as five digits before the sweep. Button12 keeps out_level within
         ' 0 to 16382. The reply line is read but not used.
         zz = "Y" & out_level.ToString("00000")
-        SerialPort1.Write(zz)
         Try
+            SerialPort1.Write(zz)
             data_s1 = SerialPort1.ReadLine()
         Catch ex As Exception
             all_stop()
@@ -260,12 +260,12 @@ Public Class Form1
                 ' Sends 21 commands per frequency, from f + 3,999,500 Hz to f + 4,000,500 Hz in 50
                 ' Hz steps. Only the highest reading is kept.
                 For stp = 3999500 To 4000500 Step 50
-                    dds_out_f = f(i) + stp
-                    ' The frequency is zero-padded to nine digits. A value of 1,000,000,000 Hz or
-                    ' more prints ten.
-                    zz = "G" + dds_out_f.ToString("000000000")
-                    SerialPort1.Write(zz)                   '送信
                     Try
+                        dds_out_f = f(i) + stp
+                        ' The frequency is zero-padded to nine digits. A value of 1,000,000,000 Hz
+                        ' or more prints ten.
+                        zz = "G" + dds_out_f.ToString("000000000")
+                        SerialPort1.Write(zz)                   '送信
                         ' Each step expects two reply lines and waits up to ReadTimeout (5000 ms)
                         ' for each. Only the first line feeds the peak.
                         data_s1 = SerialPort1.ReadLine()    '受信
