@@ -354,20 +354,20 @@ EXIT_CAL:
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        Dim ssss As Integer
+        Dim new_level As Integer
 
         Try
-            ssss = TextBox16.Text
+            new_level = TextBox16.Text
         Catch ex As Exception
             MsgBox("数値を入れてください")
             TextBox16.Text = out_level
             Exit Sub
         End Try
-        If ssss < 0 Or ssss > 16382 Then
+        If new_level < 0 Or new_level > 16382 Then
             MsgBox("0～16382の範囲を入力してください")
             Exit Sub
         End If
-        out_level = ssss
+        out_level = new_level
     End Sub
 
 
