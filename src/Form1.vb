@@ -172,7 +172,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim data_s1, data_s2, zz As String
+        Dim data_s1, data_s2, command As String
         Dim data_d, d, fn As Double
         Dim peak As Object
         Dim i As Integer
@@ -237,9 +237,9 @@ Public Class Form1
 
         ' Sends the output level as five digits before the sweep. Button12 keeps out_level within
         ' 0 to 16382. The reply line is read but not used.
-        zz = "Y" & out_level.ToString("00000")
+        command = "Y" & out_level.ToString("00000")
         Try
-            SerialPort1.Write(zz)
+            SerialPort1.Write(command)
             data_s1 = SerialPort1.ReadLine()
         Catch ex As Exception
             all_stop()
@@ -264,8 +264,8 @@ Public Class Form1
                         dds_out_f = f(i) + stp
                         ' The frequency is zero-padded to nine digits. A value of 1,000,000,000 Hz
                         ' or more prints ten.
-                        zz = "G" + dds_out_f.ToString("000000000")
-                        SerialPort1.Write(zz)                   '送信
+                        command = "G" + dds_out_f.ToString("000000000")
+                        SerialPort1.Write(command)              '送信
                         ' Each step expects two reply lines and waits up to ReadTimeout (5000 ms)
                         ' for each. Only the first line feeds the peak.
                         data_s1 = SerialPort1.ReadLine()    '受信
